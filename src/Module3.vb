@@ -22,6 +22,10 @@ Module Module3
     Public famc As String = ""
     Public curinputdata As Integer = 1
     Public onlyrowset As Boolean = False
+    '执行
+    Public iii As Integer = 0   '当前执行步骤的序号（从0开始）
+    Public interept_zd As Boolean = False   '停止执行
+    Public websleeptime As Integer = 500   '触发条件截图前等待毫秒
 
     Public Declare Function FindWindow Lib "user32" Alias "FindWindowA" _
         (ByVal lpClassName As String, ByVal lpWindowName As String) As Integer
@@ -151,7 +155,7 @@ Module Module3
             Return 0
         End Try
     End Function
-    Private Sub checkversion()
+    Public Sub checkversion()
         Try
             Dim toda As Integer = Format(Now, "yyyyMMdd")
             ' The settings value is a yyyyMMdd number, so the same day in the next month differs
