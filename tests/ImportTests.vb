@@ -1,22 +1,6 @@
 Public Class ImportTests
     Inherits AppTest
 
-    ''' <summary>数据管理 → 导入数据, the file chosen in the open-file box; checks run while it is open.</summary>
-    Private Sub Import(ByVal file As String, ByVal check As Action(Of dataimport))
-        Answering(Sub() Main.Button7.PerformClick(),
-                  Sub(f As Form)
-                      Dim di As dataimport = f
-                      Answering(Sub() di.Button1.PerformClick(), file)
-                      check(di)
-                  End Sub)
-    End Sub
-
-    Public Shared Function TextFile() As String
-        Dim file As String = Path.Combine(Path.GetTempPath(), "rows.txt")
-        IO.File.WriteAllText(file, "name" & vbTab & "code" & vbCrLf & "a1" & vbTab & "b1" & vbCrLf & "a2" & vbTab & "b2" & vbCrLf & "a3" & vbTab & "b3" & vbCrLf)
-        Return file
-    End Function
-
     <Fact>
     Public Sub TextFileImportsAndItsColumnsAreOffered()
         Import(TextFile(), Sub(di) Assert.Equal(3, di.DataGridView1.Rows.Count))

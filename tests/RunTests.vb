@@ -5,8 +5,7 @@ Public Class RunTests
     Private ReadOnly field As New TextBox With {.Multiline = True, .AcceptsReturn = True, .Dock = DockStyle.Fill}
 
     Public Sub New()
-        Answering(Sub() Main.Button7.PerformClick(),
-                  Sub(f As Form) Answering(Sub() CType(f, dataimport).Button1.PerformClick(), ImportTests.TextFile()))
+        Import(TextFile(), Sub(di) Return)
     End Sub
 
     Private Sub AddStep(ByVal x As Integer, ByVal y As Integer, ByVal wait As String, ByVal data As String, ByVal key As String)
