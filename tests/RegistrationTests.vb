@@ -21,6 +21,29 @@ Public Class RegistrationTests
     End Sub
 
     <Fact>
+    Public Sub HelpShowsTheVersionCyclesItsPagesAndEnlargesTheQrPictures()
+        Help(Sub(help)
+                 Assert.Equal("版本号：2.0", help.Label2.Text)
+                 For page As Integer = 1 To 7
+                     help.Panel1.BackgroundImage = Nothing
+                     Fire(help.Panel1, "OnClick", EventArgs.Empty)
+                     Assert.NotNull(help.Panel1.BackgroundImage)
+                 Next
+                 Dim left As Integer = help.PictureBox17.Left
+                 Fire(help.PictureBox17, "OnClick", EventArgs.Empty)
+                 Assert.Equal(New Rectangle(left - 300, help.PictureBox17.Top, 250, 250), help.PictureBox17.Bounds)
+                 Fire(help.PictureBox17, "OnClick", EventArgs.Empty)
+                 Assert.Equal(New Size(62, 62), help.PictureBox17.Size)
+                 Assert.Equal(left, help.PictureBox17.Left)
+                 Dim first As Point = help.PictureBox18.Location
+                 Fire(help.PictureBox18, "OnClick", EventArgs.Empty)
+                 Assert.Equal(New Rectangle(first.X - 300, help.PictureBox17.Top, 250, 250), help.PictureBox18.Bounds)
+                 Fire(help.PictureBox18, "OnClick", EventArgs.Empty)
+                 Assert.Equal(New Rectangle(first, New Size(62, 62)), help.PictureBox18.Bounds)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RegistrationRefusesEmptyOrWrongInputAndAFourthTry()
         Dim messages As New List(Of String)
         Help(Sub(help)
