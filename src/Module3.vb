@@ -36,7 +36,7 @@ Module Module3
     Public Const WM_GETTEXTLENGTH As Integer = &HE
     Public Const WM_GETTEXT As Integer = &HD
 
-    Declare Function WindowFromPoint Lib "user32" (ByVal xPoint As Long, ByVal yPoint As Long) As Long
+    Declare Function WindowFromPoint Lib "user32" (ByVal xyPoint As Point) As IntPtr
 
     Public ds As New DataSet
     Public dt As DataTable
@@ -74,7 +74,7 @@ Module Module3
         dt = ds.Tables(DestinationTableName)
 
         Dim sqlStr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Persist Security Info=False;" & _
-            "Data Source=" & Application.StartupPath & "\systemdata.mdb;"
+            "Jet OleDb:DataBase Password=" & pass & ";Data Source=" & Application.StartupPath & "\systemdata.mdb;"
         Dim conn As New OleDbConnection(sqlStr)
         conn.Open()
         Dim da As New OleDbDataAdapter("select * from " & DestinationTableName, conn)
@@ -82,6 +82,9 @@ Module Module3
         Dim cb As New OleDbCommandBuilder(da)
         '将dataset的变动提交给数据库
         da.Update(ds.Tables(DestinationTableName))
+        conn.Close()
+        conn.Dispose()
+        Return True
     End Function
     Public Sub showlistbox1()
         Try
@@ -141,9 +144,8 @@ Module Module3
             If mdr.HasRows Then
                 mdr.Read()
                 ' Jet returns one row even when xmlist is empty, with a Null max, so HasRows is
-                ' true; assigning that DBNull to an Integer throws, and the Catch returns 0 for an
-                ' empty table.
-                mltid = mdr.Item("faxh")
+                ' true; that Null counts as 0.
+                If Not IsDBNull(mdr.Item("faxh")) Then mltid = mdr.Item("faxh")
             Else
                 mltid = 0
             End If
@@ -377,7 +379,7 @@ Module Module3
             Dim buffer() As Byte
             Dim manager As Resources.ResourceManager = My.Resources.ResourceManager
             buffer = CType(manager.GetObject(resourname), Byte())
-            Dim file As New FileStream(Application.StartupPath & "\" & filename, FileMode.OpenOrCreate)
+            Dim file As New FileStream(Application.StartupPath & "\" & filename, FileMode.Create)
             Dim writer As New BinaryWriter(file)
 
             writer.Write(buffer)

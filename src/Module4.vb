@@ -18,6 +18,7 @@ Module Module4
     Public Declare Function DeleteDC Lib "GDI32" (ByVal hDC As Integer) As Integer
     Public Declare Function DeleteObject Lib "GDI32" (ByVal hObj As Integer) As Integer
     Public Declare Function GetDC Lib "user32" (ByVal hwnd As Integer) As Integer
+    Public Declare Function ReleaseDC Lib "user32" (ByVal hwnd As Integer, ByVal hDC As Integer) As Integer
 
     ''' <summary>
     ''' Reads the screen rectangle from (sptx,spty) to (eptx,epty) and returns the trimmed OCR text,
@@ -26,6 +27,7 @@ Module Module4
     Public Function ocrselect(ByVal sptx As Integer, ByVal spty As Integer, ByVal eptx As Integer, ByVal epty As Integer) As String
         Dim TmpBitmap As Bitmap
         Dim hBmp, hOldBmp, TmpDC, SrcDC, width, height As Integer
+        Dim Document As MODI.Document = Nothing
         Try
             ' The capture is always saved to this same path. Any error here, such as the file not
             ' existing, is ignored.
@@ -56,11 +58,13 @@ Module Module4
                 ' must use the same path.
                 newbmp.Save(Application.StartupPath + "\tmppicbox3.jpg", Imaging.ImageFormat.Tiff)
             End Using
-            DeleteDC(SrcDC)
+            TmpBitmap.Dispose()
+            newbmp.Dispose()
+            ReleaseDC(0, SrcDC)
             DeleteDC(TmpDC)
             DeleteObject(hBmp)
 
-            Dim Document As New MODI.Document
+            Document = New MODI.Document
             Document.Create(Application.StartupPath + "\tmppicbox3.jpg")
             ' English only. The two True flags let MODI orient and straighten the image before
             ' recognition.
@@ -75,6 +79,9 @@ Module Module4
         Catch ex As Exception
             ' Callers treat "" as "nothing read yet" and capture again.
             ocrselect = ""
+        Finally
+            ' Closing the document releases the image file, so the next capture can replace it.
+            If Document IsNot Nothing Then Document.Close(False)
         End Try
     End Function
 
@@ -199,9 +206,11 @@ Module Module4
             If reader.HasRows Then
                 reader.Read()
                 getcfsjnrbymc = Trim(reader.Item("scrnarea").ToString) & "|" & Trim(reader.Item("areanr").ToString) & "|" & Trim(reader.Item("pdfs").ToString) & "|" & Trim(reader.Item("tjnr").ToString) & "|" & Trim(reader.Item("act").ToString)
+                reader.Close()
             Else
                 reader.Close()
             End If
+            conn.Close()
         Catch ex As Exception
             getcfsjnrbymc = ""
         End Try
@@ -388,6 +397,7 @@ Module Module4
             If reader.HasRows Then
                 reader.Read()
                 If Trim(reader.Item("areanr")) = tmpareanr Then
+                    reader.Close()
                     checkareanr = False
                 Else
                     ' The reader must be closed before the same connection can run the update.
@@ -404,6 +414,7 @@ Module Module4
             Else
                 reader.Close()
             End If
+            conn.Close()
         Catch ex As Exception
             checkareanr = False
         End Try

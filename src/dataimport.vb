@@ -63,11 +63,12 @@ Public Class dataimport
     End Sub
     Public Shared Function GetExcelToDataTableBySheet(ByVal FileFullPath As String, _
              ByVal SheetName As String) As DataTable
+        Dim conn As OleDb.OleDbConnection = Nothing
         Try
             Dim connStr As String
 
             connStr = "Provider=Microsoft.Ace.OleDb.12.0;data source=" & FileFullPath & ";Extended Properties='Excel 12.0; HDR=Yes; IMEX=1'"
-            Dim conn As New OleDb.OleDbConnection(connStr)
+            conn = New OleDb.OleDbConnection(connStr)
             conn.Open()
             Dim ds As New DataSet
             Dim da As New OleDb.OleDbDataAdapter(String.Format("SELECT * FROM [{0}]", SheetName), conn)
@@ -77,7 +78,9 @@ Public Class dataimport
             Return ds.Tables(0)
 
         Catch ex As Exception
-
+            ' The caller reports the error and keeps its table.
+            If conn IsNot Nothing Then conn.Dispose()
+            Throw
         End Try
     End Function
 
@@ -100,7 +103,11 @@ Public Class dataimport
 
             tmpsql = tmpsql & ")"
             cmd = New OleDbCommand(tmpsql, conn)
-            cmd.ExecuteNonQuery()
+            Try
+                cmd.ExecuteNonQuery()
+            Catch ex As Exception
+                ' Table t is there from an earlier export.
+            End Try
             conn.Close()
             conn.Dispose()
         Catch ex As Exception
@@ -190,6 +197,8 @@ Public Class dataimport
                             dt.Rows.Add(currentRow)
                         Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                             MsgBox("Line " & ex.Message & " is invalid.  Skipping")
+                        Catch ex As ArgumentException
+                            MsgBox("Line " & Join(currentRow, line) & " is invalid.  Skipping")
                         End Try
                     End While
                 End With

@@ -65,7 +65,8 @@ Public Class xmlist
                 Me.Close()
 
             Catch ex As Exception
-
+                If con IsNot Nothing Then con.Dispose()
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "提示信息")
             End Try
 
 
@@ -93,7 +94,7 @@ Public Class xmlist
 
                 Me.DataGridView1.Rows.Remove(Me.DataGridView1.SelectedRows(0))
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "提示信息")
             End Try
         End If
     End Sub

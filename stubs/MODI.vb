@@ -27,6 +27,12 @@ Namespace Global.MODI
                 Images.Add(New Image With {.Layout = New Layout With {.Text = text}})
             End Using
         End Sub
+
+        ' Lets go of the picture; tesseract has read it already, so there is nothing to save.
+        Public Sub Close(ByVal SaveCall As Boolean)
+            file = Nothing
+            Images.Clear()
+        End Sub
     End Class
 
     Public Class Image

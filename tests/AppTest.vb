@@ -50,15 +50,20 @@ Public MustInherit Class AppTest
         Fire(form, "OnKeyDown", New KeyEventArgs(key))
     End Sub
 
-    ''' <summary>数据管理 → 导入数据, the file chosen in the open-file box; checks run while it is open.</summary>
-    Protected Sub Import(ByVal file As String, ByVal check As Action(Of dataimport))
+    ''' <summary>
+    ''' 数据管理 → 导入数据, the file chosen in the open-file box; checks run while it is open.
+    ''' Returns the texts of the message boxes that the import showed.
+    ''' </summary>
+    Protected Function Import(ByVal file As String, ByVal check As Action(Of dataimport)) As List(Of String)
+        Dim texts As List(Of String) = Nothing
         Answering(Sub() Main.Button7.PerformClick(),
                   Sub(f As Form)
                       Dim di As dataimport = f
-                      Answering(Sub() di.Button1.PerformClick(), file)
+                      texts = Answering(Sub() di.Button1.PerformClick(), file)
                       check(di)
                   End Sub)
-    End Sub
+        Return texts
+    End Function
 
     Public Shared Function TextFile() As String
         Dim file As String = Path.Combine(Path.GetTempPath(), "rows.txt")

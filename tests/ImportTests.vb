@@ -18,8 +18,20 @@ Public Class ImportTests
     End Sub
 
     <Fact>
-    Public Sub AMissingSheetReadsNothing()
-        Assert.Null(dataimport.GetExcelToDataTableBySheet(Data("rows.xlsx"), "Sheet2$"))
+    Public Sub ALineWithMoreFieldsThanTheHeaderIsSkipped()
+        Dim file As String = Path.Combine(Path.GetTempPath(), "extra.txt")
+        IO.File.WriteAllText(file, "name" & vbTab & "code" & vbCrLf & "a1" & vbTab & "b1" & vbCrLf & "x" & vbTab & "y" & vbTab & "z" & vbCrLf & "a3" & vbTab & "b3" & vbCrLf)
+        Assert.StartsWith("Line x", Import(file, Sub(di) Assert.Equal(2, di.DataGridView1.Rows.Count)).Single())
+        Assert.Equal("a3", autoexecsend(2, "name"))
+    End Sub
+
+    <Fact>
+    Public Sub AWorkbookThatCannotBeReadIsReportedAndTheTableKept()
+        Dim bad As String = Path.Combine(Path.GetTempPath(), "bad.xlsx")
+        File.WriteAllText(bad, "not a workbook")
+        Assert.Single(Import(bad, Sub(di) Assert.Single(Answering(Sub() di.Button2.PerformClick(), DialogResult.Yes))))
+        Assert.NotNull(dt)
+        Assert.ThrowsAny(Of ArgumentException)(Function() dataimport.GetExcelToDataTableBySheet(Data("rows.xlsx"), "Sheet2$"))
     End Sub
 
     <Fact>

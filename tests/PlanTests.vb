@@ -65,6 +65,16 @@ Public Class PlanTests
     End Sub
 
     <Fact>
+    Public Sub OpeningOrDeletingWithNoPlanSelectedIsReported()
+        Answering(Sub() Main.Button6.PerformClick(),
+                  Sub(f As Form)
+                      Dim plans As xmlist = f
+                      Assert.Equal(2, Answering(Sub() plans.Button1.PerformClick(), DialogResult.Yes).Count)
+                      Assert.Equal(2, Answering(Sub() plans.Button2.PerformClick(), DialogResult.Yes).Count)
+                  End Sub)
+    End Sub
+
+    <Fact>
     Public Sub NewPlanClearsTheOpenOne()
         AddSteps("11")
         Answering(Sub() Main.Button3.PerformClick(), "计划一")
