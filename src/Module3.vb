@@ -23,7 +23,7 @@ Module Module3
     Public curinputdata As Integer = 1
     Public onlyrowset As Boolean = False
     '执行
-    Public iii As Integer = 0   '当前执行步骤的序号（从0开始）
+    Public curstep As Integer = 0   '当前执行步骤的序号（从0开始）
     Public interept_zd As Boolean = False   '停止执行
     Public websleeptime As Integer = 500   '触发条件截图前等待毫秒
 

@@ -366,9 +366,9 @@ Module Module4
                 Try
                     If checkallcfsj = True Then
                         If tjact <> "" Then
-                            ' For example, act "5" sets iii to 3. A non-numeric act is skipped. If
-                            ' several passing triggers have an act, the last one wins.
-                            iii = CDbl(tjact) - 2
+                            ' For example, act "5" sets curstep to 3. A non-numeric act is skipped.
+                            ' If several passing triggers have an act, the last one wins.
+                            curstep = CDbl(tjact) - 2
                         End If
                     End If
                 Catch ex As Exception
