@@ -70,9 +70,6 @@ Module Module3
     End Function
 
     Function BulkCopy(ByVal ds As Object, ByVal DestinationTableName As String) As Boolean
-        Dim dt As New DataTable
-        dt = ds.Tables(DestinationTableName)
-
         Dim sqlStr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Persist Security Info=False;" & _
             "Jet OleDb:DataBase Password=" & pass & ";Data Source=" & Application.StartupPath & "\systemdata.mdb;"
         Dim conn As New OleDbConnection(sqlStr)
@@ -172,8 +169,7 @@ Module Module3
         End Try
 
         Try
-            Dim fe As Boolean = My.Computer.FileSystem.FileExists("xmjlversion.txt")
-            If fe = True Then
+            If My.Computer.FileSystem.FileExists("xmjlversion.txt") Then
                 My.Computer.FileSystem.DeleteFile("xmjlversion.txt", Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.DeletePermanently)
             End If
             ' The relative path resolves against the current directory, not

@@ -74,8 +74,7 @@ Module Module4
             ' Only the first page is read.
             image = Document.Images.Item(0)
             layout = image.Layout
-            Dim ocr_result = layout.Text.Trim
-            ocrselect = ocr_result
+            ocrselect = layout.Text.Trim
         Catch ex As Exception
             ' Callers treat "" as "nothing read yet" and capture again.
             ocrselect = ""

@@ -122,8 +122,7 @@ Public Class dataimport
              New OleDbCommandBuilder(da)
             Dim ds As New DataSet()
             da.Fill(ds, "t")
-            Dim dt As DataTable = New DataTable()
-            dt = ds.Tables("t")
+            Dim dt As DataTable = ds.Tables("t")
             Dim r1, r2 As DataRow
 
             For Each r1 In sdatatable.Rows
