@@ -57,7 +57,7 @@ Public Class dataimport
             showlistbox1() '列表框中显示导入的信息
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, "提示信息")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "提示信息")
         End Try
 
     End Sub
@@ -206,7 +206,7 @@ Public Class dataimport
             DataGridView1.DataSource = dt
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, "提示信息")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "提示信息")
         End Try
     End Sub
 
@@ -289,7 +289,7 @@ Public Class dataimport
             showlistbox1() '列表框中显示导入的信息
 
         Catch ex As Exception
-            MsgBox(ex.Message.ToString, MsgBoxStyle.Exclamation, "提示信息")
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "提示信息")
         End Try
     End Sub
 
