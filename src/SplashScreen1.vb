@@ -158,7 +158,7 @@ Public NotInheritable Class SplashScreen1
     Private Sub Label48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label48.Click
         ' Without a machine code the registration box is not toggled at all.
         If tmpjqm1 = "" Then
-            MsgBox("系统错误，请联系作者...", 16, "提示")
+            MsgBox("系统错误，请联系作者...", MsgBoxStyle.Critical, "提示")
             Exit Sub
         End If
         TextBox22.Text = tmpjqm1
